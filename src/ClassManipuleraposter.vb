@@ -56,10 +56,10 @@ Public Class ClassManipuleraPoster
 
     End Function
 
-    Function FyllInfo(ByVal PersonID As Integer, ByRef fornamn, _
-    ByRef Efternamn, _
-    ByRef Adress, ByRef postadress, ByRef postnr, ByRef email, ByRef telefon, _
-    ByRef mobil)
+    Function FyllInfo(ByVal PersonID As Integer, ByRef fornamn As Object, _
+    ByRef Efternamn As Object, _
+    ByRef Adress As Object, ByRef postadress As Object, ByRef postnr As Object, ByRef email As Object, ByRef telefon As Object, _
+    ByRef mobil As Object)
 
 
         Dim Kopia As New ClassConnection

@@ -244,7 +244,7 @@ Partial Public Class FormMain
         ' the previous search.
         If felinfo = "True" Then
             ' Ändra rubriken med antal resultat
-            LabelResultat.Text = "Resultat " & "(" & ListBoxSokResultat.Items.Count & ")"
+            LabelResultat.Text = "Resultat " & "(" & ListBoxHiddenSok.Items.Count & ")"
         Else
             MsgBox(felinfo)
         End If
