@@ -3,6 +3,7 @@
 ' ClassSok call, and hands the work on to SQLite through Mono.Data.Sqlite: the file that the
 ' connection string names as "Data source" is a SQLite database made from src/Poster.sql.
 Imports Mono.Data.Sqlite
+Imports System.Text.RegularExpressions
 
 Namespace Global.System.Data.OleDb
 
@@ -31,6 +32,29 @@ Namespace Global.System.Data.OleDb
         End Sub
     End Class
 
+    ' Jet jämför text utan hänsyn till skiftläge även för å, ä och ö; SQLite:s NOCASE och LIKE
+    ' gör det bara för A-Z, så båda byts ut här (Mono.Data.Sqlite tar in dem genom attributet)
+    <SqliteFunction(Name:="NOCASE", FuncType:=FunctionType.Collation)>
+    Friend Class Skiftlage
+        Inherits SqliteFunction
+
+        Public Overrides Function Compare(ByVal param1 As String, ByVal param2 As String) As Integer
+            Return String.Compare(param1, param2, StringComparison.CurrentCultureIgnoreCase)
+        End Function
+    End Class
+
+    ' "värde LIKE mönster" anropar like(mönster, värde); % och _ är jokertecken
+    <SqliteFunction(Name:="like", Arguments:=2, FuncType:=FunctionType.Scalar)>
+    Friend Class Monster
+        Inherits SqliteFunction
+
+        Public Overrides Function Invoke(ByVal args() As Object) As Object
+            If TypeOf args(1) Is DBNull Then Return DBNull.Value
+            Dim Uttryck As String = "^" & Regex.Escape(args(0)).Replace("%", ".*").Replace("_", ".") & "$"
+            Return Regex.IsMatch(args(1), Uttryck, RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+        End Function
+    End Class
+
     Public Class OleDbParameterCollection
         Friend Varden As New Collections.Generic.List(Of Object)
 
@@ -48,7 +72,7 @@ Namespace Global.System.Data.OleDb
 
         Private Function SqliteCommand() As SqliteCommand
             ' Jet tar "DELETE * FROM", SQLite bara "DELETE FROM"
-            Dim Sql As String = Text.RegularExpressions.Regex.Replace(CommandText, "^\s*DELETE\s+\*", "DELETE", Text.RegularExpressions.RegexOptions.IgnoreCase)
+            Dim Sql As String = Regex.Replace(CommandText, "^\s*DELETE\s+\*", "DELETE", RegexOptions.IgnoreCase)
             Dim Kommando As New SqliteCommand(Sql, Connection.Sqlite)
             For Each Varde As Object In Parameters.Varden
                 Kommando.Parameters.Add(New SqliteParameter With {.Value = Varde})
