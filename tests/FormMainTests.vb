@@ -1,5 +1,4 @@
 ' Testerna kör FormMain som programmet gör, på en ny Poster.mdb för varje test.
-<Collection("FormMain")>
 Public Class FormMainTests
     Implements IDisposable
 
