@@ -21,6 +21,7 @@ Public Class ClassManipuleraPoster
             Kopia.close()
             Return "True"
         Catch ex As Exception
+            Kopia.close()
             Return ex.Message
         End Try
 
@@ -51,6 +52,7 @@ Public Class ClassManipuleraPoster
 
             Return "True"
         Catch ex As Exception
+            Kopia.close()
             Return ex.Message
         End Try
 
@@ -75,18 +77,19 @@ Public Class ClassManipuleraPoster
             ' The result of Read is not checked, so an unknown ID makes the next line throw and
             ' returns that message.
             Reader.Read()
-            fornamn.Text = Reader.Item("Fornamn")
-            Efternamn.Text = Reader.Item("Efternamn")
-            postnr.Text = Reader.Item("postnr")
-            postadress.Text = Reader.Item("postadress")
-            email.Text = Reader.Item("email")
-            telefon.Text = Reader.Item("telefon")
-            mobil.Text = Reader.Item("mobil")
-            Adress.Text = Reader.Item("adress")
+            fornamn.Text = Reader.Item("Fornamn").ToString()
+            Efternamn.Text = Reader.Item("Efternamn").ToString()
+            postnr.Text = Reader.Item("postnr").ToString()
+            postadress.Text = Reader.Item("postadress").ToString()
+            email.Text = Reader.Item("email").ToString()
+            telefon.Text = Reader.Item("telefon").ToString()
+            mobil.Text = Reader.Item("mobil").ToString()
+            Adress.Text = Reader.Item("adress").ToString()
             Reader.Close()
             Kopia.close()
             Return "True"
         Catch ex As Exception
+            Kopia.close()
             Return ex.Message
         End Try
 

@@ -77,6 +77,7 @@ Public Class ClassSok
             Kopia.close()
             Return "True"
         Catch ex As Exception
+            Kopia.close()
             Return ex.Message
         End Try
 

@@ -39,12 +39,12 @@ Partial Public Class FormMain
 
     ' Ny post menyklick
     Private Sub MenuItemNyPost_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemNyPost.Click
-        TextBoxNyPostFornamn.Focus()
         GroupBoxAndraPost.Hide()
         GroupBoxSokPost.Hide()
         GroupBoxTabortPost.Hide()
         GroupBoxNyPost.Show()
         GroupBoxSokPost.Hide()
+        TextBoxNyPostFornamn.Focus()
     End Sub
 
     ' Ändra post menyklick
@@ -145,6 +145,8 @@ Partial Public Class FormMain
     Private Sub ListBoxAndraPost_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBoxAndraPost.SelectedIndexChanged
         Dim felinfo As String
 
+        If ListBoxAndraPost.SelectedIndex = -1 Then Exit Sub
+
         ' Ger samma index till båda listboxarna
         ListBoxHiddenAndraPersonID.SelectedIndex = ListBoxAndraPost.SelectedIndex
 
@@ -197,7 +199,9 @@ Partial Public Class FormMain
         ' record untouched.
         Dim ManipuleraPoster As New ClassManipuleraPoster
         ' Kontrollera tabort
-        If MsgBox("Vill du ta bort " & ListBoxTaBort.SelectedItem & "?", 4, "Ta bort?") = 6 Then
+        If ListBoxTaBort.SelectedIndex = -1 Then
+            MsgBox("Du måste välja någon i listan.", 64, "Rubrik")
+        ElseIf MsgBox("Vill du ta bort " & ListBoxTaBort.SelectedItem & "?", 4, "Ta bort?") = 6 Then
             ' The list is reloaded afterwards, whether or not the delete succeeded, so both lists
             ' stay paired with the table.
             Dim SQLquery, felinfo As String
@@ -253,6 +257,8 @@ Partial Public Class FormMain
     ' Lyssnar efter ändring i sökresultat listbox
     Private Sub ListBoxSokResultat_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBoxSokResultat.SelectedIndexChanged
         Dim felInfo As String
+
+        If ListBoxSokResultat.SelectedIndex = -1 Then Exit Sub
 
         ' This pairs the chosen result with its PersonID in the hidden list before the details are
         ' fetched.

@@ -27,8 +27,9 @@ Namespace Global.System.Data.OleDb
             Sqlite.Open()
         End Sub
 
+        ' Som OleDb: att stänga en koppling som inte är öppen gör ingenting
         Public Sub Close()
-            Sqlite.Close()
+            If Sqlite IsNot Nothing Then Sqlite.Close()
         End Sub
     End Class
 
@@ -96,12 +97,17 @@ Namespace Global.System.Data.OleDb
             Sqlite = Reader
         End Sub
 
+        Private Rad As Boolean
+
         Public Function Read() As Boolean
-            Return Sqlite.Read()
+            Rad = Sqlite.Read()
+            Return Rad
         End Function
 
+        ' Som OleDb: utan aktuell rad finns inget att läsa
         Default Public ReadOnly Property Item(ByVal name As String) As Object
             Get
+                If Not Rad Then Throw New InvalidOperationException("No data exists for the row/column.")
                 Return Sqlite(name)
             End Get
         End Property

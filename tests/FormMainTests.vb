@@ -89,8 +89,10 @@ Public Class FormMainTests
     Sub AndraFyllerFaltenOchSparar()
         NyPost("Anna", "Berg", "Lund", "111")
         NyPost("Per", "Ek", "Malmö", "222")
+        ' Fält som saknar värde i databasen är tomma (NULL)
+        Assert.Equal("True", New ClassManipuleraPoster().SkapaAndraPost("INSERT INTO Poster(Fornamn,Efternamn) values('Karin','Lind')"))
         Meny(1, 1)
-        Assert.Equal({"Anna Berg", "Per Ek"}, Poster("ListBoxAndraPost"))
+        Assert.Equal({"Anna Berg", "Per Ek", "Karin Lind"}, Poster("ListBoxAndraPost"))
         CType(Kontroll("ListBoxAndraPost"), ListBox).SelectedIndex = 1
         Assert.Equal("Malmö", Kontroll("TextBoxAndraPostPostadress").Text)
         Kontroll("TextBoxAndraPostTelefon").Text = "333"
@@ -100,6 +102,9 @@ Public Class FormMainTests
         Assert.Equal("111", Kontroll("TextBoxAndraPostTelefon").Text)
         CType(Kontroll("ListBoxAndraPost"), ListBox).SelectedIndex = 1
         Assert.Equal("333", Kontroll("TextBoxAndraPostTelefon").Text)
+        Svara(Sub() CType(Kontroll("ListBoxAndraPost"), ListBox).SelectedIndex = 2)
+        Assert.Equal("Uppdaterat persondata", Meddelanden.Last())
+        Assert.Equal("", Kontroll("TextBoxAndraPostTelefon").Text)
     End Sub
 
     <Fact>
