@@ -92,12 +92,11 @@ Namespace Global.System.Data.OleDb
 
     Public Class OleDbDataReader
         Private Sqlite As SqliteDataReader
+        Private Rad As Boolean
 
         Friend Sub New(ByVal Reader As SqliteDataReader)
             Sqlite = Reader
         End Sub
-
-        Private Rad As Boolean
 
         Public Function Read() As Boolean
             Rad = Sqlite.Read()
