@@ -20,15 +20,15 @@ Partial Public Class FormMain
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
-    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemArkiv As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemAvsluta As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItemPost As System.Windows.Forms.MenuItem
     Friend WithEvents GroupBoxNyPost As System.Windows.Forms.GroupBox
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.MainMenu1 = New System.Windows.Forms.MainMenu
-        Me.MenuItem1 = New System.Windows.Forms.MenuItem
-        Me.MenuItem2 = New System.Windows.Forms.MenuItem
-        Me.MenuItem3 = New System.Windows.Forms.MenuItem
+        Me.MenuItemArkiv = New System.Windows.Forms.MenuItem
+        Me.MenuItemAvsluta = New System.Windows.Forms.MenuItem
+        Me.MenuItemPost = New System.Windows.Forms.MenuItem
         Me.MenuItemNyPost = New System.Windows.Forms.MenuItem
         Me.MenuItemAndraPost = New System.Windows.Forms.MenuItem
         Me.MenuItemTabortPost = New System.Windows.Forms.MenuItem
@@ -106,24 +106,24 @@ Partial Public Class FormMain
         '
         'MainMenu1
         '
-        Me.MainMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem1, Me.MenuItem3, Me.MenuItemSok})
+        Me.MainMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItemArkiv, Me.MenuItemPost, Me.MenuItemSok})
         '
-        'MenuItem1
+        'MenuItemArkiv
         '
-        Me.MenuItem1.Index = 0
-        Me.MenuItem1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem2})
-        Me.MenuItem1.Text = "Arkiv"
+        Me.MenuItemArkiv.Index = 0
+        Me.MenuItemArkiv.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItemAvsluta})
+        Me.MenuItemArkiv.Text = "Arkiv"
         '
-        'MenuItem2
+        'MenuItemAvsluta
         '
-        Me.MenuItem2.Index = 0
-        Me.MenuItem2.Text = "Avsluta"
+        Me.MenuItemAvsluta.Index = 0
+        Me.MenuItemAvsluta.Text = "Avsluta"
         '
-        'MenuItem3
+        'MenuItemPost
         '
-        Me.MenuItem3.Index = 1
-        Me.MenuItem3.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItemNyPost, Me.MenuItemAndraPost, Me.MenuItemTabortPost})
-        Me.MenuItem3.Text = "Post"
+        Me.MenuItemPost.Index = 1
+        Me.MenuItemPost.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItemNyPost, Me.MenuItemAndraPost, Me.MenuItemTabortPost})
+        Me.MenuItemPost.Text = "Post"
         '
         'MenuItemNyPost
         '

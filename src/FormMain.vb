@@ -275,7 +275,7 @@ Partial Public Class FormMain
     End Sub
 
     ' Avsluta
-    Private Sub MenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+    Private Sub MenuItemAvsluta_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemAvsluta.Click
         ' Closing the main form ends Application.Run, and with it the program.
         Me.Close()
     End Sub
