@@ -182,8 +182,7 @@ Partial Public Class FormMain
                 MsgBox(felinfo)
             End If
         Else
-            ' Style 64 shows the information icon.
-            MsgBox("Du måste välja någon i listan.", 64, "Rubrik")
+            MsgBox("Du måste välja någon i listan.", MsgBoxStyle.Information, "Rubrik")
         End If
     End Sub
 
@@ -195,13 +194,12 @@ Partial Public Class FormMain
 
     ' Ta bort post knapp
     Private Sub ButtonTaBort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonTaBort.Click
-        ' Style 4 gives Yes/No buttons, and 6 is the Yes answer; any other answer leaves the
-        ' record untouched.
+        ' Any answer but Yes leaves the record untouched.
         Dim ManipuleraPoster As New ClassManipuleraPoster
         ' Kontrollera tabort
         If ListBoxTaBort.SelectedIndex = -1 Then
-            MsgBox("Du måste välja någon i listan.", 64, "Rubrik")
-        ElseIf MsgBox("Vill du ta bort " & ListBoxTaBort.SelectedItem & "?", 4, "Ta bort?") = 6 Then
+            MsgBox("Du måste välja någon i listan.", MsgBoxStyle.Information, "Rubrik")
+        ElseIf MsgBox("Vill du ta bort " & ListBoxTaBort.SelectedItem & "?", MsgBoxStyle.YesNo, "Ta bort?") = MsgBoxResult.Yes Then
             ' The list is reloaded afterwards, whether or not the delete succeeded, so both lists
             ' stay paired with the table.
             Dim SQLquery, felinfo As String
