@@ -154,7 +154,7 @@ Partial Public Class FormMain
         Dim ManipuleraPoster As New ClassManipuleraPoster
 
         ' Hämtar personid från hiddenlistboxen och skickar till klassen
-        felinfo = ManipuleraPoster.FyllInfo(ListBoxHiddenAndraPersonID.SelectedItem.ToString(), TextBoxAndraPostFornamn, TextBoxAndraPostEfternamn, TextBoxAndraPostAdress, TextBoxAndraPostPostadress, TextBoxAndraPostPostnummer, TextBoxAndraPostEmail, TextBoxAndraPostTelefon, TextBoxAndraPostMobil)
+        felinfo = ManipuleraPoster.FyllInfo(ListBoxHiddenAndraPersonID.SelectedItem, TextBoxAndraPostFornamn, TextBoxAndraPostEfternamn, TextBoxAndraPostAdress, TextBoxAndraPostPostadress, TextBoxAndraPostPostnummer, TextBoxAndraPostEmail, TextBoxAndraPostTelefon, TextBoxAndraPostMobil)
 
         If felinfo <> "True" Then
             MsgBox(felinfo)
